@@ -268,7 +268,7 @@ Partial Public Class eazyWallet
             While dr.Read
                 Ques = dr.Item("Login_Ques")
                 hintAns = dr.Item("Login_Ans")
-                iPass = dr.Item("Login_Password")
+                iPass = decode("YOUR_ENCRYPTION_KEY", dr.Item("Login_Password"))
             End While
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -340,6 +340,8 @@ Partial Public Class eazyWallet
                 nUnValu = Int((rup - pdown + 1) * SecureRnd() + pdown)
             ElseIf allowDigit Then
                 nUnValu = Int((nup - ndown + 1) * SecureRnd() + ndown)
+            Else
+                Continue While
             End If
             strPassStr = strPassStr & Chr(nUnValu)
             IndNum = IndNum + 1
@@ -556,13 +558,13 @@ Partial Public Class eazyWallet
                 End Try
 
                 pnlEditCategory.Visible = False
+                fillcombo(cmbModCategory)
             End If
             cn.Close()
         Else
             MessageBox.Show("Enter Category.", "Error", MessageBoxButtons.OK, _
              MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End If
-        fillcombo(cmbModCategory)
     End Sub
 
     Private Sub mnuViewCategory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewCategory.Click

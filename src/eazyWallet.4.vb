@@ -329,11 +329,12 @@ Partial Public Class eazyWallet
                 Else
                     dr.Close()
                     qrystr = "INSERT INTO Entry (Entry_ID, Entry_Title, Entry_Username, Entry_Password, Entry_Category_Id, Entry_Notes) values (@id,@title,@user,@pass,@cat,@notes)"
+                    Dim newId As Object = getMaxEntry()
                     cmd = New SqlCeCommand(qrystr, cn)
                     cmd.CommandText = qrystr
 
                     Try
-                        cmd.Parameters.AddWithValue("@id", getMaxEntry())
+                        cmd.Parameters.AddWithValue("@id", newId)
                         cmd.Parameters.AddWithValue("@title", txtTitle.Text)
                         cmd.Parameters.AddWithValue("@user", encode("YOUR_ENCRYPTION_KEY", sqlsafe(txtUN.Text)))
                         cmd.Parameters.AddWithValue("@pass", encode("YOUR_ENCRYPTION_KEY", sqlsafe(txtPIN.Text)))

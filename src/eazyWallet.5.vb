@@ -57,7 +57,7 @@ Partial Public Class eazyWallet
             While dr.Read
                 id = dr.Item(0).ToString
                 entryText = dr.Item(1).ToString
-                Dim uname As String = decode("Y78FJ60K", dr.Item(2).ToString)
+                Dim uname As String = decode("YOUR_ENCRYPTION_KEY", dr.Item(2).ToString)
                 itemNew = New ListViewItem(id)
                 itemNew.SubItems.Add(entryText)              'Entry_Title
                 itemNew.SubItems.Add(uname)              'Entry_Username
@@ -66,7 +66,6 @@ Partial Public Class eazyWallet
                 updaterecord += 1
 
             End While
-            AddHandler lstView.ColumnClick, AddressOf lstView_ColumnClick
             If Me.ProgressBar1.Value < Me.ProgressBar1.Maximum Then
                 Me.ProgressBar1.Value += Me.ProgressBar1.Minimum
             End If
@@ -93,7 +92,7 @@ Partial Public Class eazyWallet
         End Try
     End Sub
 
-    Private Sub lstView_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs)
+    Private Sub lstView_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs) Handles lstView.ColumnClick
         Dim cHeader As ColHeader = CType(lstView.Columns(e.Column), ColHeader)
         cHeader.ascending = Not cHeader.ascending
 
@@ -142,9 +141,9 @@ Partial Public Class eazyWallet
             cmd.CommandType = CommandType.Text
             dr = cmd.ExecuteReader(CommandBehavior.Default)
             While dr.Read()
-                lblSUN.Text = decode("Y78FJ60K", dr.Item(2).ToString)
-                txtSPass.Text = decode("Y78FJ60K", dr.Item(3).ToString)
-                txtSNotes.Text = decode("Y78FJ60K", dr.Item(5).ToString)
+                lblSUN.Text = decode("YOUR_ENCRYPTION_KEY", dr.Item(2).ToString)
+                txtSPass.Text = decode("YOUR_ENCRYPTION_KEY", dr.Item(3).ToString)
+                txtSNotes.Text = decode("YOUR_ENCRYPTION_KEY", dr.Item(5).ToString)
 
             End While
         Catch ex As Exception
@@ -171,10 +170,10 @@ Partial Public Class eazyWallet
             dr = cmd.ExecuteReader(CommandBehavior.Default)
             While dr.Read()
                 txtTitle.Text = dr.Item("Entry_Title")
-                txtUN.Text = decode("Y78FJ60K", dr.Item("Entry_Username"))
-                txtPIN.Text = decode("Y78FJ60K", dr.Item("Entry_Password"))
+                txtUN.Text = decode("YOUR_ENCRYPTION_KEY", dr.Item("Entry_Username"))
+                txtPIN.Text = decode("YOUR_ENCRYPTION_KEY", dr.Item("Entry_Password"))
                 Me.cmbCat.SelectedValue = dr.Item("Entry_Category_ID")
-                txtNotes.Text = decode("Y78FJ60K", dr.Item("Entry_Notes"))
+                txtNotes.Text = decode("YOUR_ENCRYPTION_KEY", dr.Item("Entry_Notes"))
             End While
         Catch ex As Exception
             MessageBox.Show(ex.Message)
