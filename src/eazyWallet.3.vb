@@ -14,7 +14,7 @@ Partial Public Class eazyWallet
 
     'function get application folder path
     Private Function ApplicationLocation() As String
-        Return Path.GetDirectoryName(Assembly.GetExecutingAssembly().GetName().CodeBase.ToString())
+        Return Path.GetDirectoryName(New Uri(Assembly.GetExecutingAssembly().GetName().CodeBase.ToString()).LocalPath)
     End Function
 
     'database encoding

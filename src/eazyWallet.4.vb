@@ -213,7 +213,7 @@ Partial Public Class eazyWallet
 
     End Sub
 
-    Private Sub mnuNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNew.Click
+    Private Sub mnuNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNew.Click, pctNew.Click
         isupdate = False
         lblEntry.Text = "New Entry"
         btnAdd.Text = "ADD"
@@ -394,7 +394,7 @@ Partial Public Class eazyWallet
         End If
     End Sub
 
-    Private Sub mnuQuickView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuQuickView.Click
+    Private Sub mnuQuickView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuQuickView.Click, pctView.Click
         ShowPanel(pnlView)
         fillEntry(cmbEntry)
         lblQVTitle.Text = ""
@@ -453,7 +453,7 @@ Partial Public Class eazyWallet
         End If
     End Sub
 
-    Private Sub mnuSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSearch.Click
+    Private Sub mnuSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSearch.Click, pctSearch.Click
         ShowPanel(pnlSearch)
         lstView.Clear()
         lblSUN.Text = ""

@@ -207,11 +207,105 @@ Partial Public Class eazyWallet
         End Select
     End Sub
 
-    Private Sub mnuBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBackup.Click
+    Private Sub mnuBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBackup.Click, pctBackup.Click
         rdBackup1.Checked = True
         chkBackup.Checked = False
         ProgressBar2.Visible = False
         lblProgress.Visible = False
         ShowPanel(pnlBackup)
+    End Sub
+
+    Private Sub mnuStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStart.Click
+        ShowPanel(pnlMain)
+    End Sub
+
+    Private Sub btnBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackup.Click
+        If rdBackup2.Checked = True And cmbBackup.SelectedIndex < 0 Then
+            MessageBox.Show("Select backup type.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        End If
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then
+            Exit Sub
+        End If
+        lblProgress.Visible = True
+        lblProgress.Text = "Backup in progress...Please Wait"
+        ProgressBar2.Visible = True
+        Me.ProgressBar2.Minimum = 20
+        Me.ProgressBar2.Maximum = 100
+        Me.ProgressBar2.Value = Me.ProgressBar2.Minimum
+        Application.DoEvents()
+        Try
+            If rdBackup1.Checked = True Then
+                IO.File.Copy(Combine(ApplicationLocation(), "eazyWallet.sdf"), SaveFileDialog1.FileName, True)
+            Else
+                exportEntries(SaveFileDialog1.FileName, cmbBackup.Text)
+            End If
+            Me.ProgressBar2.Value += Me.ProgressBar2.Minimum
+            If chkBackup.Checked = True Then
+                cn = New SqlCeConnection("Data Source= " & ApplicationLocation() & cnStr)
+                cn.Open()
+                cmd = New SqlCeCommand("delete from entry", cn)
+                cmd.ExecuteNonQuery()
+                cmd.CommandText = "delete from category"
+                cmd.ExecuteNonQuery()
+                cn.Close()
+            End If
+            Me.ProgressBar2.Value = Me.ProgressBar2.Maximum
+            Me.lblProgress.Text = "Complete!"
+            MessageBox.Show("Backup Created.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    'write every entry, decrypted, to fileName as Plain Text, HTML, CSV or XML
+    Private Sub exportEntries(ByVal fileName As String, ByVal format As String)
+        Dim entries As New DataTable("Entry")
+        cn = New SqlCeConnection("Data Source= " & ApplicationLocation() & cnStr)
+        cmd = New SqlCeCommand("SELECT e.Entry_Title AS Title, c.Category_Name AS Category, e.Entry_Username AS UserName, e.Entry_Password AS Password, e.Entry_Notes AS Notes FROM Entry e inner join Category c on c.Category_id = e.Entry_Category_ID order by e.Entry_Title", cn)
+        da = New SqlCeDataAdapter(cmd)
+        da.Fill(entries)
+        Dim names() As String = {"Title", "Category", "UserName", "Password", "Notes"}
+        Dim text As New System.Text.StringBuilder
+        If format = "HTML" Then
+            text.Append("<html><body><table border=""1""><tr><th>" & String.Join("</th><th>", names) & "</th></tr>")
+        ElseIf format = "CSV" Then
+            text.AppendLine(String.Join(",", names))
+        End If
+        For Each row As DataRow In entries.Rows
+            For i As Integer = 2 To 4
+                row(i) = decode("YOUR_ENCRYPTION_KEY", row(i).ToString)
+            Next
+            Dim values() As String = Array.ConvertAll(row.ItemArray, Function(v) v.ToString)
+            Select Case format
+                Case "HTML"
+                    text.Append("<tr><td>" & String.Join("</td><td>", Array.ConvertAll(values, AddressOf Net.WebUtility.HtmlEncode)) & "</td></tr>")
+                Case "CSV"
+                    text.AppendLine("""" & String.Join(""",""", Array.ConvertAll(values, Function(v) v.Replace("""", """"""))) & """")
+                Case "Plain Text"
+                    For i As Integer = 0 To 4
+                        text.AppendLine(names(i) & ": " & values(i))
+                    Next
+                    text.AppendLine()
+            End Select
+        Next
+        If format = "XML" Then
+            entries.WriteXml(fileName)
+        Else
+            If format = "HTML" Then text.Append("</table></body></html>")
+            IO.File.WriteAllText(fileName, text.ToString)
+        End If
+    End Sub
+
+    Private Sub btnRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRestore.Click
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            Try
+                IO.File.Copy(OpenFileDialog1.FileName, Combine(ApplicationLocation(), "eazyWallet.sdf"), True)
+                MessageBox.Show("Backup Restored.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+                eazyWallet_Load(sender, e)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
+        End If
     End Sub
 End Class

@@ -111,6 +111,19 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub DashboardAndItsPicturesOpenTheirPanels()
+        Using ui As WalletUi = WalletUi.LoggedIn()
+            For Each pair In {Tuple.Create(ui.Form.pctNew, ui.Form.pnlEntry), Tuple.Create(ui.Form.pctSearch, ui.Form.pnlSearch),
+                              Tuple.Create(ui.Form.pctView, ui.Form.pnlView), Tuple.Create(ui.Form.pctBackup, ui.Form.pnlBackup)}
+                ui.Form.mnuStart.PerformClick()
+                Assert.Same(ui.Form.pnlMain, ui.Shown)
+                Raise(pair.Item1, "OnClick", EventArgs.Empty)
+                Assert.Same(pair.Item2, ui.Shown)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SoftKeyboardShrinksThePanelsToTheVisibleDesktopAndBack()
         Using ui As WalletUi = WalletUi.LoggedIn()
             ui.Form.InputPanel1.Enabled = True

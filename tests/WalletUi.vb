@@ -14,10 +14,11 @@ Public Class WalletUi
 
     Public ReadOnly Form As eazyWallet
     Public ReadOnly Messages As New List(Of String)
-    'the answer to every message box, and the file name typed into the next file dialog (Nothing cancels it)
+    'the answer to every message box, and the file name typed into every file dialog (Nothing cancels it)
     Public Reply As DialogResult = DialogResult.Yes
     Public FileName As String
-    Private ReadOnly answered As New List(Of Form)
+    Private ReadOnly shownAt As New Dictionary(Of Form, Integer)
+    Private ticks As Integer
     Private WithEvents closer As New Timer With {.Interval = 20}
 
     Public Sub New(Optional ByVal keepWallet As Boolean = False)
@@ -117,27 +118,36 @@ Public Class WalletUi
         Return values
     End Function
 
-    Private Shared Function Field(ByVal owner As Object, ByVal name As String) As Object
-        Return owner.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
+    Private Shared Function Field(ByVal owner As Object, ByVal declaring As Type, ByVal name As String) As Object
+        Return declaring.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
     End Function
 
+    'Answers each box and dialog on every tick until it closes, as a click may come before it is
+    'ready. A file dialog is answered half a second after it shows, once it has listed its folder:
+    'answered sooner, Mono's file dialog can lock up.
     Private Sub closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles closer.Tick
-        For Each open As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If Not open.Visible OrElse answered.Contains(open) Then Continue For
+        ticks += 1
+        For Each hidden As Form In shownAt.Keys.Where(Function(shown) Not shown.Visible).ToArray()
+            shownAt.Remove(hidden)
+        Next
+        For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(shown) shown.Visible).ToArray()
+            Dim isNew As Boolean = Not shownAt.ContainsKey(open)
+            If isNew Then shownAt(open) = ticks
             Select Case open.GetType().Name
                 Case "MessageBoxForm"
-                    answered.Add(open)
-                    Messages.Add(CStr(Field(open, "msgbox_text")))
+                    If isNew Then Messages.Add(CStr(Field(open, open.GetType(), "msgbox_text")))
                     open.DialogResult = Reply
                 Case "DialogForm"
-                    answered.Add(open)
-                    Dim dialog As Object = Field(open, "owner")
-                    If FileName Is Nothing Then
+                    Dim dialog As Object = Field(open, open.GetType(), "owner")
+                    Dim files As Object = Field(dialog, GetType(FileDialog), "vfs")
+                    Dim listing As Threading.Thread = Field(files, files.GetType(), "worker")
+                    If ticks - shownAt(open) < 25 OrElse listing IsNot Nothing AndAlso listing.IsAlive Then
+                        Continue For
+                    ElseIf FileName Is Nothing Then
                         open.DialogResult = DialogResult.Cancel
                     Else
-                        CType(Field(dialog, "fileNameComboBox"), ComboBox).Text = FileName
-                        CType(Field(dialog, "openSaveButton"), Button).PerformClick()
-                        FileName = Nothing
+                        CType(Field(dialog, GetType(FileDialog), "fileNameComboBox"), ComboBox).Text = FileName
+                        CType(Field(dialog, GetType(FileDialog), "openSaveButton"), Button).PerformClick()
                     End If
             End Select
         Next
