@@ -80,6 +80,19 @@ Public Class EntryTests
     End Sub
 
     <Fact>
+    Public Sub AnEntryThatCannotBeDecryptedIsReported()
+        Using ui As WalletUi = WalletUi.LoggedIn()
+            ui.AddCategory("Money")
+            Dim foreign As String = New Simple3Des("another key").EncryptData("me")
+            Sql("INSERT INTO Entry VALUES (1, 'Bank', '" & foreign & "', '" & foreign & "', 1, '" & foreign & "')")
+            ui.Form.mnuQuickView.PerformClick()
+            ui.Form.btnView.PerformClick()
+            Assert.Equal("The data could not be decrypted with the password.", ui.LastMessage)
+            Assert.Equal("", ui.Form.lbQVUN.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SearchListsByTitlePrefixOrAllShowsDetailsAndSortsByColumn()
         Using ui As WalletUi = WalletUi.LoggedIn()
             ui.AddCategory("Money")

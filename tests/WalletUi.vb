@@ -156,5 +156,8 @@ Public Class WalletUi
     Public Sub Dispose() Implements IDisposable.Dispose
         closer.Stop()
         Form.Dispose()
+        'the form's drawing objects are finalized now, not on the finalizer thread while the next form paints
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 End Class
