@@ -41,13 +41,11 @@ Public Class StartTests
         Using ui As New WalletUi()
             ui.SetPassword("secret", "secret", "Q?", "A")
             ui.Messages.Clear()
-            ui.Form.btnLogin.PerformClick()
-            ui.Form.txtLpass.Text = "wrong"
-            ui.Form.btnLogin.PerformClick()
+            ui.Login("")
+            ui.Login("wrong")
             Assert.Equal({"Enter Password.", "Incorrect Password."}, ui.Messages)
             Assert.Same(ui.Form.pnlLogin, ui.Shown)
-            ui.Form.txtLpass.Text = "secret"
-            ui.Form.btnLogin.PerformClick()
+            ui.Login("secret")
             Assert.Same(ui.Form.pnlMain, ui.Shown)
             Assert.True(ui.Form.mnuFile.Enabled And ui.Form.mnuSettings.Enabled)
             Assert.Equal("Exit", ui.Form.mnuExit.Text)
@@ -67,8 +65,7 @@ Public Class StartTests
             ui.Form.txtHintAns.Text = "Rex"
             ui.Form.btnResetPass.PerformClick()
             Assert.Same(ui.Form.pnlLogin, ui.Shown)
-            ui.Form.txtLpass.Text = "eazyWallet123"
-            ui.Form.btnLogin.PerformClick()
+            ui.Login("eazyWallet123")
             Assert.Same(ui.Form.pnlMain, ui.Shown)
         End Using
     End Sub
@@ -84,11 +81,9 @@ Public Class StartTests
         End Using
         Assert.Single(Sql("SELECT Login_ID FROM Login"))
         Using ui As New WalletUi(keepWallet:=True)
-            ui.Form.txtLpass.Text = "secret"
-            ui.Form.btnLogin.PerformClick()
+            ui.Login("secret")
             Assert.Equal("Incorrect Password.", ui.LastMessage)
-            ui.Form.txtLpass.Text = "changed"
-            ui.Form.btnLogin.PerformClick()
+            ui.Login("changed")
             Assert.Same(ui.Form.pnlMain, ui.Shown)
         End Using
     End Sub
@@ -101,8 +96,7 @@ Public Class StartTests
             Assert.Same(ui.Form.pnlAbout, ui.Shown)
             ui.Form.mnuExit.PerformClick()
             Assert.Same(ui.Form.pnlLogin, ui.Shown)
-            ui.Form.txtLpass.Text = "secret"
-            ui.Form.btnLogin.PerformClick()
+            ui.Login("secret")
             ui.Reply = DialogResult.No
             ui.Form.mnuExit.PerformClick()
             Assert.Equal("Do you really want to quit?", ui.LastMessage)

@@ -35,10 +35,14 @@ Public Class WalletUi
     Public Shared Function LoggedIn() As WalletUi
         Dim ui As New WalletUi()
         ui.SetPassword("secret", "secret", "First pet?", "Rex")
-        ui.Form.txtLpass.Text = "secret"
-        ui.Form.btnLogin.PerformClick()
+        ui.Login("secret")
         Return ui
     End Function
+
+    Public Sub Login(ByVal pass As String)
+        Form.txtLpass.Text = pass
+        Form.btnLogin.PerformClick()
+    End Sub
 
     Public Sub SetPassword(ByVal pass As String, ByVal repass As String, ByVal ques As String, ByVal ans As String)
         Form.txtPass.Text = pass
