@@ -228,7 +228,7 @@ Partial Public Class eazyWallet
             cn = New SqlCeConnection("Data Source= " & ApplicationLocation() & cnStr)
             cn.Open()
             Dim strCmd As String = "SELECT c.category_id, c.category_name, count(e.entry_category_id) as entry_count FROM Category c Left join entry e on e.entry_category_id = c.category_id group by c.category_id, c.category_name, e.entry_category_id"
-            Dim cmd As New SqlCeCommand(strCmd, cn)
+            cmd = New SqlCeCommand(strCmd, cn)
             cmd.CommandType = CommandType.Text
             dr = cmd.ExecuteReader(CommandBehavior.Default)
             lstCategory.Clear()
@@ -262,7 +262,7 @@ Partial Public Class eazyWallet
             cn = New SqlCeConnection("Data Source= " & ApplicationLocation() & cnStr)
             cn.Open()
             strUpd = "SELECT * from login"
-            Dim cmd As New SqlCeCommand(strUpd, cn)
+            cmd = New SqlCeCommand(strUpd, cn)
             cmd.CommandType = CommandType.Text
             dr = cmd.ExecuteReader(CommandBehavior.Default)
             While dr.Read

@@ -33,7 +33,7 @@ Partial Public Class eazyWallet
             If Me.ProgressBar1.Value < Me.ProgressBar1.Maximum Then
                 Me.ProgressBar1.Value += Me.ProgressBar1.Minimum
             End If
-            Dim cmd As New SqlCeCommand(str, cn)
+            cmd = New SqlCeCommand(str, cn)
             cmd.CommandType = CommandType.Text
             If title <> "" Then
                 cmd.Parameters.AddWithValue("@title", title & "%")
@@ -137,7 +137,7 @@ Partial Public Class eazyWallet
             cn = New SqlCeConnection("Data Source= " & ApplicationLocation() & cnStr)
             cn.Open()
             Dim strSQL As String = "SELECT * FROM Entry where Entry_Id=" & entryid
-            Dim cmd As New SqlCeCommand(strSQL, cn)
+            cmd = New SqlCeCommand(strSQL, cn)
             cmd.CommandType = CommandType.Text
             dr = cmd.ExecuteReader(CommandBehavior.Default)
             While dr.Read()
@@ -165,7 +165,7 @@ Partial Public Class eazyWallet
             cn = New SqlCeConnection("Data Source= " & ApplicationLocation() & cnStr)
             cn.Open()
             Dim strSQL As String = "SELECT * from Entry where Entry_ID=" & lstView.FocusedItem.SubItems.Item(0).Text
-            Dim cmd As New SqlCeCommand(strSQL, cn)
+            cmd = New SqlCeCommand(strSQL, cn)
             cmd.CommandType = CommandType.Text
             dr = cmd.ExecuteReader(CommandBehavior.Default)
             While dr.Read()
