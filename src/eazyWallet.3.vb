@@ -121,6 +121,7 @@ Partial Public Class eazyWallet
     'get maximum ID in category. used in adding new category
     Private Function getMaxCategory()
         Try
+            cn.Close()
             cn = New SqlCeConnection("Data Source=" & ApplicationLocation() & cnStr)
             cn.Open()
             Dim strCMD As String = "SELECT Max(Category_ID) FROM Category"
@@ -145,6 +146,7 @@ Partial Public Class eazyWallet
     'get maximum ID in entry, used in adding entry
     Private Function getMaxEntry()
         Try
+            cn.Close()
             cn = New SqlCeConnection("Data Source=" & ApplicationLocation() & cnStr)
             cn.Open()
             Dim strCMD As String = "SELECT Max(Entry_ID) FROM Entry"

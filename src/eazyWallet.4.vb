@@ -324,7 +324,10 @@ Partial Public Class eazyWallet
 
                 If dr.Read Then
                     MessageBox.Show("Entry with this title already exists.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-                    txtCatName.Text = ""
+                    txtTitle.Text = ""
+                    dr.Close()
+                    cmd.Dispose()
+                    cn.Close()
 
                 Else
                     dr.Close()
