@@ -473,11 +473,11 @@ Partial Public Class eazyWallet
                 cmd.Parameters.AddWithValue("@name", txtCatName.Text)
                 Try
                     cmd.ExecuteNonQuery()
+                    MessageBox.Show("Category Created.", "Success", MessageBoxButtons.OK, _
+                    MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                 Finally
-                    MessageBox.Show("Category Created.", "Success", MessageBoxButtons.OK, _
-                    MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                     txtCatName.Text = ""
                     cmd.Dispose()
                 End Try
@@ -551,12 +551,12 @@ Partial Public Class eazyWallet
                 cmd.Parameters.AddWithValue("@id", cmbModCategory.SelectedValue)
                 Try
                     cmd.ExecuteNonQuery()
+                    MessageBox.Show("Category Updated.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information, _
+                    MessageBoxDefaultButton.Button1)
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                 Finally
                     cmd.Dispose()
-                    MessageBox.Show("Category Updated.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information, _
-                    MessageBoxDefaultButton.Button1)
                 End Try
 
                 pnlEditCategory.Visible = False

@@ -26,6 +26,8 @@ Partial Public Class eazyWallet
                                 cmd.ExecuteNonQuery()
                             Catch ex As Exception
                                 MessageBox.Show(ex.Message)
+                                cn.Close()
+                                Exit Select
                             Finally
                                 cmd.Dispose()
                             End Try
@@ -37,6 +39,8 @@ Partial Public Class eazyWallet
                                 cmd.ExecuteNonQuery()
                             Catch ex As Exception
                                 MessageBox.Show(ex.Message)
+                                cn.Close()
+                                Exit Select
                             Finally
                                 cmd.Dispose()
                             End Try
@@ -99,16 +103,16 @@ Partial Public Class eazyWallet
                 cmd.Parameters.AddWithValue("@ans", txtAns.Text)
 
                 cmd.ExecuteNonQuery()
+                MessageBox.Show("Password Created/Updated.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                Exit Sub
 
             Finally
-                MessageBox.Show("Password Created/Updated.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                 cmd.Dispose()
+                cn.Close()
             End Try
-
-            cn.Close()
 
             If log_pass = False Then
                 log_pass = True
@@ -155,12 +159,12 @@ Partial Public Class eazyWallet
                 cmd.Parameters.AddWithValue("@pass", encode("YOUR_ENCRYPTION_KEY", "eazyWallet123"))
 
                 cmd.ExecuteNonQuery()
+                MessageBox.Show("Password reset to eazyWallet123. Please change it after you login.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
 
             Finally
-                MessageBox.Show("Password reset to eazyWallet123. Please change it after you login.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                 cmd.Dispose()
             End Try
 
@@ -345,16 +349,16 @@ Partial Public Class eazyWallet
                         cmd.Parameters.AddWithValue("@notes", notes)
 
                         cmd.ExecuteNonQuery()
-
-                    Catch ex As Exception
-                        MessageBox.Show(ex.Message)
-
-                    Finally
                         MessageBox.Show("Entry Added.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                         txtTitle.Text = ""
                         txtUN.Text = ""
                         txtPIN.Text = ""
                         txtNotes.Text = ""
+
+                    Catch ex As Exception
+                        MessageBox.Show(ex.Message)
+
+                    Finally
                         cmd.Dispose()
                     End Try
 
@@ -374,12 +378,12 @@ Partial Public Class eazyWallet
                     cmd.Parameters.AddWithValue("@id", CInt(lstView.FocusedItem.SubItems(0).Text))
 
                     cmd.ExecuteNonQuery()
+                    MessageBox.Show("Entry Updated.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
 
                 Finally
-                    MessageBox.Show("Entry Updated.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                     isupdate = False
                     txtTitle.Text = ""
                     txtUN.Text = ""

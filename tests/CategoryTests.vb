@@ -49,6 +49,12 @@ Public Class CategoryTests
             ui.Form.btnCatDel.PerformClick()
             Assert.Equal("Select category to delete.", ui.LastMessage)
             ui.Form.lstCategory.Items(0).Checked = True
+            FailWrites("DELETE", "Category")
+            ui.Form.btnCatDel.PerformClick()
+            Assert.Contains("write failed", ui.LastMessage)
+            Assert.Equal(3, Sql("SELECT Entry_ID FROM Entry").Count)
+            Sql("DROP TRIGGER fail")
+            ui.Form.lstCategory.Items(0).Checked = True
             ui.Form.btnCatDel.PerformClick()
             Assert.Equal({"Mail"}, Sql("SELECT Category_Name FROM Category"))
             Assert.Equal({"Inbox"}, Sql("SELECT Entry_Title FROM Entry"))

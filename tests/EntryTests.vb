@@ -12,9 +12,14 @@ Public Class EntryTests
             ui.AddEntry("Bank", "me", "1234")
             Assert.Equal({"Enter Title", "Enter AC No/Username", "Enter PIN/Password", "If category is blank, go to Settings & create a category before you continue."}, ui.Messages)
             ui.AddCategory("Money")
+            FailWrites("INSERT", "Entry")
+            ui.AddEntry("Bank", "me", "1234", "branch 7")
+            Assert.Contains("write failed", ui.LastMessage)
+            Assert.Equal("Bank", ui.Form.txtTitle.Text)
+            Sql("DROP TRIGGER fail")
             ui.AddEntry("Bank", "me", "1234", "branch 7")
             ui.AddEntry("Bank", "you", "0000")
-            Assert.Equal({"Entry Added.", "Entry with this title already exists."}, ui.Messages.Skip(5))
+            Assert.Equal({"Entry Added.", "Entry with this title already exists."}, ui.Messages.Skip(6))
             Dim stored As Object() = Sql("SELECT Entry_Username FROM Entry UNION ALL SELECT Entry_Password FROM Entry UNION ALL SELECT Entry_Notes FROM Entry").ToArray()
             Assert.DoesNotContain("me", stored)
             Assert.Equal({"me", "1234", "branch 7"}, stored.Select(Function(value) New Simple3Des(Key).DecryptData(value)))
@@ -135,6 +140,11 @@ Public Class EntryTests
             Assert.Same(ui.Form.pnlSearch, ui.Shown)
             Assert.Equal({"you"}, ui.Column(2))
             Assert.Equal(Of Object)({1}, Sql("SELECT Entry_Category_ID FROM Entry"))
+            FailWrites("UPDATE", "Entry")
+            ui.SelectRow(0)
+            ui.Form.mnuContextUpdate.PerformClick()
+            ui.Form.btnAdd.PerformClick()
+            Assert.Contains("write failed", ui.LastMessage)
         End Using
     End Sub
 

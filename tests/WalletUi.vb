@@ -122,6 +122,11 @@ Public Class WalletUi
         Return values
     End Function
 
+    'makes every INSERT, UPDATE or DELETE on a table fail, as a broken disk would, until Sql("DROP TRIGGER fail")
+    Public Shared Sub FailWrites(ByVal operation As String, ByVal table As String)
+        Sql("CREATE TRIGGER fail BEFORE " & operation & " ON " & table & " BEGIN SELECT RAISE(ABORT, 'write failed'); END")
+    End Sub
+
     Private Shared Function Field(ByVal owner As Object, ByVal declaring As Type, ByVal name As String) As Object
         Return declaring.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
     End Function
