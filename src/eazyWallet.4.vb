@@ -310,7 +310,7 @@ Partial Public Class eazyWallet
             Dim notes As String
             notes = sqlsafe(txtNotes.Text)
             If notes <> "" Then
-                notes = encode("YOUR_ENCRYPTION_KEY", sqlsafe(txtNotes.Text))
+                notes = encode("YOUR_ENCRYPTION_KEY", txtNotes.Text)
             Else
                 notes = encode("YOUR_ENCRYPTION_KEY", " ")
             End If
@@ -343,8 +343,8 @@ Partial Public Class eazyWallet
                     Try
                         cmd.Parameters.AddWithValue("@id", newId)
                         cmd.Parameters.AddWithValue("@title", txtTitle.Text)
-                        cmd.Parameters.AddWithValue("@user", encode("YOUR_ENCRYPTION_KEY", sqlsafe(txtUN.Text)))
-                        cmd.Parameters.AddWithValue("@pass", encode("YOUR_ENCRYPTION_KEY", sqlsafe(txtPIN.Text)))
+                        cmd.Parameters.AddWithValue("@user", encode("YOUR_ENCRYPTION_KEY", txtUN.Text))
+                        cmd.Parameters.AddWithValue("@pass", encode("YOUR_ENCRYPTION_KEY", txtPIN.Text))
                         cmd.Parameters.AddWithValue("@cat", Convert.ToInt32(cmbCat.SelectedValue))
                         cmd.Parameters.AddWithValue("@notes", notes)
 
@@ -371,8 +371,8 @@ Partial Public Class eazyWallet
 
                 Try
                     cmd.Parameters.AddWithValue("@title", txtTitle.Text)
-                    cmd.Parameters.AddWithValue("@user", encode("YOUR_ENCRYPTION_KEY", sqlsafe(txtUN.Text)))
-                    cmd.Parameters.AddWithValue("@pass", encode("YOUR_ENCRYPTION_KEY", sqlsafe(txtPIN.Text)))
+                    cmd.Parameters.AddWithValue("@user", encode("YOUR_ENCRYPTION_KEY", txtUN.Text))
+                    cmd.Parameters.AddWithValue("@pass", encode("YOUR_ENCRYPTION_KEY", txtPIN.Text))
                     cmd.Parameters.AddWithValue("@cat", Convert.ToInt32(cmbCat.SelectedValue))
                     cmd.Parameters.AddWithValue("@notes", notes)
                     cmd.Parameters.AddWithValue("@id", CInt(lstView.FocusedItem.SubItems(0).Text))

@@ -127,12 +127,12 @@ Public Class EntryTests
         Using ui As WalletUi = WalletUi.LoggedIn()
             ui.AddCategory("Money")
             ui.AddCategory("Mail")
-            ui.AddEntry("Inbox", "me", "1234", "web", category:=1)
+            ui.AddEntry("Inbox", "me", "1234", "Bob's web", category:=1)
             ui.Search("In")
             ui.SelectRow(0)
             ui.Form.mnuContextUpdate.PerformClick()
             Assert.Same(ui.Form.pnlEntry, ui.Shown)
-            Assert.Equal({"Inbox", "me", "1234", "web", "Mail"}, {ui.Form.txtTitle.Text, ui.Form.txtUN.Text, ui.Form.txtPIN.Text, ui.Form.txtNotes.Text, ui.Form.cmbCat.Text})
+            Assert.Equal({"Inbox", "me", "1234", "Bob's web", "Mail"}, {ui.Form.txtTitle.Text, ui.Form.txtUN.Text, ui.Form.txtPIN.Text, ui.Form.txtNotes.Text, ui.Form.cmbCat.Text})
             ui.Form.txtUN.Text = "you"
             ui.Form.cmbCat.SelectedIndex = 0
             ui.Form.btnAdd.PerformClick()
@@ -140,6 +140,7 @@ Public Class EntryTests
             Assert.Same(ui.Form.pnlSearch, ui.Shown)
             Assert.Equal({"you"}, ui.Column(2))
             Assert.Equal(Of Object)({1}, Sql("SELECT Entry_Category_ID FROM Entry"))
+            Assert.Equal("Bob's web", New Simple3Des(Key).DecryptData(Sql("SELECT Entry_Notes FROM Entry").Single()))
             FailWrites("UPDATE", "Entry")
             ui.SelectRow(0)
             ui.Form.mnuContextUpdate.PerformClick()
