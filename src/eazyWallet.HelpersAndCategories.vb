@@ -295,61 +295,60 @@ Partial Public Class eazyWallet
     End Function
 
     Private Function GenratePass(ByVal passlen As Integer, ByVal allowUcase As Boolean, ByVal allowLcase As Boolean, ByVal allowDigit As Boolean, ByVal allowSpChar As Boolean)
-        Dim IndNum As Integer
+        Dim charCount As Integer
         Dim bUpper As Integer, bLower As Integer, bDigit As Integer, bSpChar As Integer
 
-        Dim ndown As Integer = 48
-        Dim nup As Integer = 57
-        Dim pdown As Integer = 65
-        Dim rup As Integer = 90
-        Dim qdown As Integer = 97
-        Dim sup As Integer = 122
-        Dim kdown As Integer = 33
-        Dim kup As Integer = 46
-        Dim nUnValu As Integer
+        Dim firstDigit As Integer = 48
+        Dim lastDigit As Integer = 57
+        Dim firstUpper As Integer = 65
+        Dim lastUpper As Integer = 90
+        Dim firstLower As Integer = 97
+        Dim lastLower As Integer = 122
+        Dim firstSpecial As Integer = 33
+        Dim lastSpecial As Integer = 46
+        Dim charCode As Integer
         Dim strPassStr As String
         Dim nloop As Integer
-        Dim IndValid As Integer
-        Dim nchk As Integer
+        Dim kindsFound As Integer
 
         bUpper = 0
         bLower = 0
         bDigit = 0
         bSpChar = 0
         strPassStr = ""
-        IndNum = 0
-        Dim IndLogIterate As Integer = 0
+        charCount = 0
+        Dim kindsAllowed As Integer = 0
 
         If allowUcase Then
-            IndLogIterate = IndLogIterate + 1
+            kindsAllowed = kindsAllowed + 1
         End If
         If allowLcase Then
-            IndLogIterate = IndLogIterate + 1
+            kindsAllowed = kindsAllowed + 1
         End If
         If allowDigit Then
-            IndLogIterate = IndLogIterate + 1
+            kindsAllowed = kindsAllowed + 1
         End If
         If allowSpChar Then
-            IndLogIterate = IndLogIterate + 1
+            kindsAllowed = kindsAllowed + 1
         End If
 
-        While IndNum <> passlen
+        While charCount <> passlen
             If (Int(9 * SecureRnd() + 2) <= 2) And allowSpChar Then
-                nUnValu = Int((kup - kdown + 1) * SecureRnd() + kdown)
+                charCode = Int((lastSpecial - firstSpecial + 1) * SecureRnd() + firstSpecial)
             ElseIf (Int(9 * SecureRnd() + 2) > 2) And (Int(9 * SecureRnd() + 2) <= 5) And allowLcase Then
-                nUnValu = Int((sup - qdown + 1) * SecureRnd() + qdown)
+                charCode = Int((lastLower - firstLower + 1) * SecureRnd() + firstLower)
             ElseIf (Int(9 * SecureRnd() + 2) > 5) And (Int(9 * SecureRnd() + 2) <= 7) And allowUcase Then
-                nUnValu = Int((rup - pdown + 1) * SecureRnd() + pdown)
+                charCode = Int((lastUpper - firstUpper + 1) * SecureRnd() + firstUpper)
             ElseIf allowDigit Then
-                nUnValu = Int((nup - ndown + 1) * SecureRnd() + ndown)
+                charCode = Int((lastDigit - firstDigit + 1) * SecureRnd() + firstDigit)
             Else
                 Continue While
             End If
-            strPassStr = strPassStr & Chr(nUnValu)
-            IndNum = IndNum + 1
-            If IndNum = passlen Then
+            strPassStr = strPassStr & Chr(charCode)
+            charCount = charCount + 1
+            If charCount = passlen Then
                 For nloop = 1 To passlen
-                    If Asc(Mid(strPassStr, nloop, 1)) > 64 And Asc(Mid(strPassStr, nloop, 1)) < 90 And allowUcase Then
+                    If Asc(Mid(strPassStr, nloop, 1)) > 64 And Asc(Mid(strPassStr, nloop, 1)) < lastUpper And allowUcase Then
                         bUpper = 1
                     End If
                     If Asc(Mid(strPassStr, nloop, 1)) > 96 And Asc(Mid(strPassStr, nloop, 1)) < 123 And allowLcase Then
@@ -362,14 +361,14 @@ Partial Public Class eazyWallet
                         bSpChar = 1
                     End If
                 Next nloop
-                nchk = bUpper + bLower + bDigit + bSpChar
-                If nchk <> IndLogIterate Then
+                kindsFound = bUpper + bLower + bDigit + bSpChar
+                If kindsFound <> kindsAllowed Then
                     strPassStr = ""
                     bUpper = 0
                     bLower = 0
                     bDigit = 0
                     bSpChar = 0
-                    IndNum = 0
+                    charCount = 0
                 End If
             End If
         End While
