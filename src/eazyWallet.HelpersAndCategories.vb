@@ -9,31 +9,22 @@ Imports Microsoft.WindowsCE.Forms
 Partial Public Class eazyWallet
     Inherits System.Windows.Forms.Form
 
-    'Declare global variables here..
-
-
     'function get application folder path
     Private Function ApplicationLocation() As String
-        Return Path.GetDirectoryName(New Uri(Assembly.GetExecutingAssembly().GetName().CodeBase.ToString()).LocalPath)
+        Return Path.GetDirectoryName(New Uri(Assembly.GetExecutingAssembly().GetName().CodeBase).LocalPath)
     End Function
 
     'database encoding
     Private Function encode(ByVal key As String, ByVal msg As String)
-        Dim cipherText As String
         Dim des As New Simple3Des(key)
-        cipherText = des.EncryptData(msg)
-        encode = cipherText
-        Return encode
+        Return des.EncryptData(msg)
     End Function
 
     'Database decoding.
     Private Function decode(ByVal key As String, ByVal cipherTxt As String)
-        Dim plainTxt As String
         Dim des As New Simple3Des(key)
         Try
-            plainTxt = des.DecryptData(cipherTxt)
-            decode = plainTxt
-            Return decode
+            Return des.DecryptData(cipherTxt)
         Catch e As CryptographicException
             MsgBox("The data could not be decrypted with the password.")
         End Try
@@ -42,9 +33,7 @@ Partial Public Class eazyWallet
     'This function make sql string safe for entry into database
     Private Function sqlsafe(ByVal StringS)
         If StringS <> "" Then
-            StringS = Replace(StringS, "'", "''")
-            sqlsafe = StringS
-            Return sqlsafe
+            Return Replace(StringS, "'", "''")
         End If
     End Function
 
@@ -69,7 +58,6 @@ Partial Public Class eazyWallet
 
 
         If InputPanel1.Enabled = False Then
-            Dim rc = InputPanel1.VisibleDesktop
             pnlAddCategory.Height = 268
             pnlAddCategory.AutoScroll = False
             pnlModCategory.Height = 268
@@ -184,9 +172,9 @@ Partial Public Class eazyWallet
             ComboToFill.ValueMember = "Category_ID"
             ComboToFill.Visible = True
         Catch sqlex As SqlCeException
-            MsgBox(sqlex.Message.ToString)
+            MsgBox(sqlex.Message)
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         Finally
             da.Dispose()
             dt.Dispose()
@@ -212,9 +200,9 @@ Partial Public Class eazyWallet
             ComboToFill.ValueMember = "Entry_ID"
             ComboToFill.Visible = True
         Catch sqlex As SqlCeException
-            MsgBox(sqlex.Message.ToString)
+            MsgBox(sqlex.Message)
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         Finally
             da.Dispose()
             dt.Dispose()

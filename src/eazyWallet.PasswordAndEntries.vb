@@ -22,7 +22,7 @@ Partial Public Class eazyWallet
                             cmd = New SqlCeCommand(qrystr, cn)
                             cmd.CommandText = qrystr
                             Try
-                                cmd.Parameters.AddWithValue("@id", CInt(itm.Text.ToString))
+                                cmd.Parameters.AddWithValue("@id", CInt(itm.Text))
                                 cmd.ExecuteNonQuery()
                             Catch ex As Exception
                                 MessageBox.Show(ex.Message)
@@ -35,7 +35,7 @@ Partial Public Class eazyWallet
                             cmd = New SqlCeCommand(qrystr2, cn)
                             cmd.CommandText = qrystr2
                             Try
-                                cmd.Parameters.AddWithValue("@id", CInt(itm.Text.ToString))
+                                cmd.Parameters.AddWithValue("@id", CInt(itm.Text))
                                 cmd.ExecuteNonQuery()
                             Catch ex As Exception
                                 MessageBox.Show(ex.Message)
